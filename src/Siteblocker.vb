@@ -10,17 +10,22 @@ Public Class Siteblocker
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         MsgBox("Minimize all open windows, before continuing and ensure you have an active Internet Connection", MsgBoxStyle.Exclamation)
     Me.WindowState = Windows.Forms.FormWindowState.Minimized
-        If Not IO.Directory.Exists("c:\WinSB\%Sites%") Then
-            My.Computer.FileSystem.CreateDirectory("c:\WinSB\%Sites%")
-        End If
-        My.Computer.Network.DownloadFile(
-  "http://downloads.example/uploads/hosts",
-  "c:\WinSB\%Sites%\hosts")
-        My.Computer.FileSystem.DeleteFile("C:\Windows\System32\drivers\etc\hosts")
-        File.Move("c:\WinSB\%Sites%\hosts", "C:\Windows\System32\drivers\etc\hosts")
+        Try
+            If Not IO.Directory.Exists("c:\WinSB\%Sites%") Then
+                My.Computer.FileSystem.CreateDirectory("c:\WinSB\%Sites%")
+            End If
+            My.Computer.Network.DownloadFile(
+      "http://downloads.example/uploads/hosts",
+      "c:\WinSB\%Sites%\hosts", "", "", False, 100000, True)
+            My.Computer.FileSystem.DeleteFile("C:\Windows\System32\drivers\etc\hosts")
+            File.Move("c:\WinSB\%Sites%\hosts", "C:\Windows\System32\drivers\etc\hosts")
+        Catch ex As Exception
+            MsgBox("Siteblocker could not block sites: " & ex.Message, MsgBoxStyle.Critical)
+            Exit Sub
+        End Try
         MsgBox("Siteblocker Complete, Please Confirm Deltion of WinSB Folder.")
         My.Computer.FileSystem.DeleteDirectory(
-  "c:\WinSB", FileIO.UIOption.AllDialogs, FileIO.RecycleOption.SendToRecycleBin)
+  "c:\WinSB", FileIO.UIOption.AllDialogs, FileIO.RecycleOption.SendToRecycleBin, FileIO.UICancelOption.DoNothing)
         MsgBox("Sites Blocked, Siteblocker will now close.")
         Application.Exit()
     End Sub

@@ -33,6 +33,18 @@ Public Class SiteblockerTests
             Assert.False(File.Exists(folder & "/C:/Windows/System32/drivers/etc/hosts"))
             Assert.False(Directory.Exists(folder & "/c:/WinSB"))
         Next
+        ' Offline, the program says why it could not block sites, and stays open.
+        Dim offline As New ProcessStartInfo("mono", Root & "/src/bin/Debug/net48/SiteBlocker.exe") With {.WorkingDirectory = Directory.CreateTempSubdirectory().FullName}
+        offline.Environment("http_proxy") = "http://127.0.0.1:9"
+        Using app = Process.Start(offline)
+            Process.Start("timeout", "30 xdotool search --sync --name ""Harbor Lane Labs""").WaitForExit()
+            For i = 1 To 3
+                Process.Start("xdotool", "key Return").WaitForExit()
+                Threading.Thread.Sleep(1000)
+            Next
+            Assert.False(app.HasExited)
+            app.Kill()
+        End Using
     End Sub
 
 End Class
